@@ -34,9 +34,9 @@ Public Class Smartnavigator
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         WebBrowser1.Stop()
-        ' ShowDialog blocks until the main screen closes, so this form closes only afterwards;
-        ' stopping first keeps the page from loading behind the dialog.
-        Ecran_principal.ShowDialog()
+        ' The main screen is shown again and this form closes; stopping first
+        ' keeps the page from loading behind it.
+        Ecran_principal.Show()
         Me.Close()
     End Sub
 

@@ -1,7 +1,7 @@
 Public Class cartes
 
 
-    Private Sub WebBrowser1_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
+    Private Sub WebBrowser1_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser1.Navigated
         ' code holds the number of the map on screen, "1" to "7", set by the menu handlers below.
         ' Each value matches one menu item: 1 MenuItem8, 2 MenuItem9, then 3 to 7 MenuItem11 to
         ' MenuItem15, skipping the separator and header items.

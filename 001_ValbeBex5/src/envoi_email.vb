@@ -56,7 +56,7 @@ Public Class envoi_email
     End Sub
 
 
-    Private Sub Button_contact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_contact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_contact.Click
         Dim myContactDialog As ChooseContactDialog
         Dim result As DialogResult
         myContactDialog = New ChooseContactDialog()

@@ -171,7 +171,7 @@ Public Class envoi_sms
         End If
     End Sub
 
-    Private Sub TextBox_contact_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox_contact_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_contact.TextChanged
         TextBox_numero.Text = TextBox_contact.Text
     End Sub
 

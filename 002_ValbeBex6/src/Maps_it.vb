@@ -136,8 +136,8 @@ Public Class maps_it
 
     Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
         Me.Close()
-        ' ShowDialog keeps this handler waiting until maps closes.
-        maps.ShowDialog()
+        ' Show returns at once, so this screen is closed while maps is on screen.
+        maps.Show()
     End Sub
 
     Private Sub Adresse2_got_focus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Adresse2.GotFocus

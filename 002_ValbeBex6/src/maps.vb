@@ -172,7 +172,7 @@ Public Class maps
         Me.Close()
 
         ' On affiche l'écran de recherche d'itinéraire
-        maps_it.ShowDialog()
+        maps_it.Show()
     End Sub
 
 
