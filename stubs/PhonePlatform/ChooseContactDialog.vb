@@ -24,7 +24,7 @@ Namespace Microsoft.WindowsMobile.Forms
             Controls.AddRange(New Control() {List, ok, cancel})
             AcceptButton = ok
             CancelButton = cancel
-            Dim file As String = Path.Combine(Path.GetDirectoryName(GetType(ChooseContactDialog).Assembly.Location), "contacts.txt")
+            Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "contacts.txt")
             For Each line As String In System.IO.File.ReadAllLines(file)
                 Dim fields() As String = line.Split(";"c)
                 If fields.Length < 3 Then Continue For

@@ -1,0 +1,121 @@
+Imports ValbeBex._6
+
+''' <summary>The jobs of 002_ValbeBex6: road maps, route search and the chronometer.</summary>
+Public Class Part6Tests
+
+    Private Shared Function Main() As Ecran_principal
+        Dim f As Ecran_principal = P6.Forms.Ecran_principal
+        If Not f.Visible Then f.Show()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Main_screen_menu_opens_the_road_maps_and_the_chronometer()
+        Run(Sub()
+                P6.Forms.maps = Nothing
+                P6.Forms.calculator = Nothing
+                Main().MenuItem2.PerformClick()
+                Assert.True(P6.Forms.maps.Visible)
+                P6.Forms.maps.MenuItem2.PerformClick()
+                Main().MenuItem3.PerformClick()
+                Assert.True(P6.Forms.calculator.Visible)
+                P6.Forms.calculator.MenuItem1.PerformClick()
+                Assert.True(Main().Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Maps_and_route_screens_switch_both_ways_again_and_again()
+        Run(Sub()
+                P6.Forms.maps = Nothing
+                P6.Forms.maps_it = Nothing
+                Dim onScreen As New List(Of String)
+                Dim note As Action = Sub() onScreen.Add(If(P6.Forms.maps.Visible, "maps ", "") & If(P6.Forms.maps_it.Visible, "maps_it", ""))
+                Play(AddressOf Main().MenuItem2.PerformClick,
+                     Sub() P6.Forms.maps.MenuItem5.PerformClick(), note,
+                     Sub() P6.Forms.maps_it.MenuItem5.PerformClick(), note,
+                     Sub() P6.Forms.maps.MenuItem5.PerformClick(), note,
+                     Sub() P6.Forms.maps_it.MenuItem2.PerformClick(), note)
+                Assert.Equal(New String() {"maps_it", "maps ", "maps_it", ""}, onScreen.ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Maps_searches_a_town_and_refuses_the_placeholder()
+        Run(Sub()
+                P6.Forms.maps = Nothing
+                Dim m As maps = P6.Forms.maps
+                Play(AddressOf m.Show,
+                     Sub() Tap(m.Recherche),
+                     Sub()
+                         Assert.True(m.Label1.Visible)
+                         m.Adresse.Text = "Lyon"
+                         Tap(m.Recherche)
+                         Assert.False(m.PictureBox2.Visible)
+                         Assert.False(m.Label1.Visible)
+                         m.MenuItem2.PerformClick()
+                     End Sub)
+                Assert.Equal(New String() {"Veuillez indiquer un lieu d'arrivée"}, Messages.ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Maps_address_box_empties_on_focus_and_the_keyboard_resizes_the_panel()
+        Run(Sub()
+                P6.Forms.maps = Nothing
+                Dim m As maps = P6.Forms.maps
+                m.Show()
+                Dim full As Integer = m.Panel1.Height
+                m.Adresse.Focus()
+                Assert.Equal("", m.Adresse.Text)
+                Assert.True(m.InputPanel1.Enabled)
+                Assert.Equal(m.InputPanel1.VisibleDesktop.Height, m.Panel1.Height)
+                m.InputPanel1.Enabled = False
+                Assert.Equal(full, m.Panel1.Height)
+                m.MenuItem2.PerformClick()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Route_search_refuses_each_placeholder_with_its_own_message()
+        Run(Sub()
+                P6.Forms.maps_it = Nothing
+                Dim r As maps_it = P6.Forms.maps_it
+                Play(AddressOf r.Show,
+                     Sub() Tap(r.Recherche),
+                     Sub()
+                         r.Adresse.Text = "Lyon"
+                         Tap(r.Recherche)
+                     End Sub,
+                     Sub()
+                         Assert.True(r.PictureBox2.Visible)
+                         r.Adresse2.Text = "Grenoble"
+                         Tap(r.Recherche)
+                         Assert.False(r.PictureBox2.Visible)
+                         Assert.False(r.Label1.Visible)
+                         r.MenuItem2.PerformClick()
+                     End Sub)
+                Assert.Equal(New String() {"Veuillez indiquer un lieu de départ!", "Veuillez indiquer un lieu d'arrivée"}, Messages.ToArray())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Chronometer_picture_button_starts_and_stops_and_reset_hides_the_result()
+        Run(Sub()
+                P6.Forms.calculator = Nothing
+                Dim c As calculator = P6.Forms.calculator
+                Play(Sub() Main().MenuItem3.PerformClick(),
+                     Sub() Tap(c.Touch_button1),
+                     Until(Function() c.durée_secondes.Text = "03"),
+                     Sub()
+                         Tap(c.Touch_button1)
+                         Assert.Equal("0", c.Start.Text)
+                         Assert.Equal("1", c.distance.Text)
+                         Assert.True(c.distance.Visible AndAlso c.texte_resultat.Visible AndAlso c.Label1.Visible)
+                         c.MenuItem2.PerformClick()
+                         Assert.False(c.distance.Visible OrElse c.texte_resultat.Visible OrElse c.Label1.Visible)
+                         c.MenuItem1.PerformClick()
+                     End Sub)
+            End Sub)
+    End Sub
+End Class
