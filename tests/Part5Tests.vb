@@ -99,7 +99,7 @@ Public Class Part5Tests
                      End Sub,
                      AddressOf sms.MenuItem2.PerformClick)
                 Assert.Equal(New String() {"Message correctement envoyé à 0699887766."}, Messages.ToArray())
-                Assert.Equal("SMS to 0699887766" & vbCrLf.Substring(2) & Environment.NewLine & "Subject: " & Environment.NewLine &
+                Assert.Equal("SMS to 0699887766" & Environment.NewLine & "Subject: " & Environment.NewLine &
                              "Appelez moi d'urgence." & vbCrLf & ">SMS envoyé par ZENRETIX Surveillance météorologique 2.5 Mobile" &
                              Environment.NewLine & "----" & Environment.NewLine, File.ReadAllText(outbox))
                 Assert.False(sms.Visible)
@@ -227,13 +227,7 @@ Public Class Part5Tests
                 Main().MenuItem7.PerformClick()
                 Main().MenuItem14.PerformClick()
             End Sub)
-        Dim deadline As Date = Date.Now.AddSeconds(20)
-        Do Until ReadIfThere(log).Split(New String() {vbLf}, StringSplitOptions.RemoveEmptyEntries).Length = 2 OrElse Date.Now > deadline
-            Threading.Thread.Sleep(100)
-        Loop
-        Dim lines As String() = ReadIfThere(log).Split(New String() {vbLf}, StringSplitOptions.RemoveEmptyEntries)
-        Array.Sort(lines)
-        Assert.Equal(New String() {"PhoneAgent.exe started", "pWord.exe started"}, lines)
+        Assert.Equal(New String() {"PhoneAgent.exe started", "pWord.exe started"}, LogLines(log, 2))
     End Sub
 
     <Fact>

@@ -118,4 +118,16 @@ Public Class Part6Tests
                      End Sub)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Maps_menu_starts_Google_Maps_and_TomTom_from_their_phone_paths()
+        Dim log As String = Path.Combine(Path.GetDirectoryName(NewOutbox()), "phone-programs.log")
+        Run(Sub()
+                P6.Forms.maps = Nothing
+                Dim m As maps = P6.Forms.maps
+                Play(AddressOf m.Show, AddressOf m.MenuItem3.PerformClick, AddressOf m.MenuItem4.PerformClick, AddressOf m.MenuItem2.PerformClick)
+                Assert.Empty(Messages)
+            End Sub)
+        Assert.Equal(New String() {"GoogleMaps.exe started", "TomTom Navigator.exe started"}, LogLines(log, 2))
+    End Sub
 End Class

@@ -149,8 +149,15 @@ Public Module Ui
         Return file
     End Function
 
-    Public Function ReadIfThere(ByVal file As String) As String
-        If System.IO.File.Exists(file) Then Return System.IO.File.ReadAllText(file)
-        Return ""
+    ' The lines of a log that the started programs write, sorted, once there are count of them.
+    Public Function LogLines(ByVal log As String, ByVal count As Integer) As String()
+        Dim lines As String() = {}
+        Dim deadline As Date = Date.Now.AddSeconds(20)
+        Do Until lines.Length >= count OrElse Date.Now > deadline
+            Thread.Sleep(100)
+            If File.Exists(log) Then lines = File.ReadAllLines(log)
+        Loop
+        Array.Sort(lines, StringComparer.Ordinal)
+        Return lines
     End Function
 End Module
