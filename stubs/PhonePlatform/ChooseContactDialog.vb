@@ -27,7 +27,7 @@ Namespace Microsoft.WindowsMobile.Forms
             Dim file As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "contacts.txt")
             For Each line As String In System.IO.File.ReadAllLines(file)
                 Dim fields() As String = line.Split(";"c)
-                If fields.Length < 3 Then Continue For
+                If line.StartsWith("#") OrElse fields.Length < 3 Then Continue For
                 Contacts.Add(New Contact() With {.FirstName = fields(0), .MobileTelephoneNumber = fields(1), .Email1Address = fields(2)})
                 List.Items.Add(fields(0))
             Next
