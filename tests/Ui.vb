@@ -36,8 +36,7 @@ Public Module Ui
             If uiThread Is Nothing Then
                 uiThread = New Thread(Sub()
                                           marshal = New Control()
-                                          marshal.CreateControl()
-                                          Dim unused As IntPtr = marshal.Handle
+                                          Dim created As IntPtr = marshal.Handle ' BeginInvoke needs the handle
                                           For Each item As Action In work.GetConsumingEnumerable()
                                               item()
                                           Next
