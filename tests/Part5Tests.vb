@@ -172,15 +172,21 @@ Public Class Part5Tests
                 P5.Forms.envoi_email = Nothing
                 Dim outbox As String = NewOutbox()
                 Dim mail As envoi_email = P5.Forms.envoi_email
-                Play(AddressOf Main().MenuItem16.PerformClick,
-                     Sub()
-                         mail.TextBox_contact.Text = "voisin@exemple.example"
-                         mail.TextBox_emailbody.Text = "Tornade en approche."
-                         mail.MenuItem2.PerformClick()
-                     End Sub)
-                Assert.Equal("E-mail (Messagerie) to voisin@exemple.example" & Environment.NewLine & "Subject: Alerter par e-mail" &
-                             Environment.NewLine & "Tornade en approche." & Environment.NewLine & "----" & Environment.NewLine, File.ReadAllText(outbox))
-                Assert.Equal(New String() {"E-mail correctement envoyé à voisin@exemple.example."}, Messages.ToArray())
+                ' Two e-mails one after the other through the same screen: the second finds it unlocked.
+                For Each address As String In New String() {"voisin@exemple.example", "mairie@exemple.example"}
+                    Play(AddressOf Main().MenuItem16.PerformClick,
+                         Sub()
+                             Assert.Equal("Alerter par e-mail", mail.Text)
+                             Assert.True(mail.TextBox_contact.Enabled AndAlso mail.TextBox_emailbody.Enabled AndAlso mail.Button_contact.Enabled AndAlso mail.MenuItem1.Enabled AndAlso mail.MenuItem2.Enabled)
+                             mail.TextBox_contact.Text = address
+                             mail.TextBox_emailbody.Text = "Tornade en approche."
+                             mail.MenuItem2.PerformClick()
+                         End Sub)
+                Next
+                Dim sent As String = "E-mail (Messagerie) to {0}" & Environment.NewLine & "Subject: Alerter par e-mail" &
+                                     Environment.NewLine & "Tornade en approche." & Environment.NewLine & "----" & Environment.NewLine
+                Assert.Equal(String.Format(sent, "voisin@exemple.example") & String.Format(sent, "mairie@exemple.example"), File.ReadAllText(outbox))
+                Assert.Equal(New String() {"E-mail correctement envoyé à voisin@exemple.example.", "E-mail correctement envoyé à mairie@exemple.example."}, Messages.ToArray())
             End Sub)
     End Sub
 

@@ -70,7 +70,7 @@ Public Class envoi_email
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         ' Inputs and menus are locked while sending so the message cannot be edited or sent twice;
-        ' only the catch unlocks them.
+        ' both the success path and the catch unlock them.
         Me.Text = "Patientez..."
         TextBox_contact.Enabled = False
         TextBox_emailbody.Enabled = False
@@ -94,6 +94,12 @@ Public Class envoi_email
       TextBox_emailbody.Text = ""
       TextBox_contact.Text = ""
       PictureBox_contact.Image = My.Resources.Avatar
+            Me.Text = "Alerter par e-mail"
+            TextBox_contact.Enabled = True
+            TextBox_emailbody.Enabled = True
+            Button_contact.Enabled = True
+            MenuItem1.Enabled = True
+            MenuItem2.Enabled = True
 
         Catch ex As Exception
             Dim Validation As MsgBoxResult
