@@ -59,20 +59,38 @@ Public Class Part6Tests
             End Sub)
     End Sub
 
+    ' The keyboard leaves 188 of the phone's 268-pixel desktop, whatever the X screen.
     <Fact>
-    Public Sub Maps_address_box_empties_on_focus_and_the_keyboard_resizes_the_panel()
+    Public Sub Address_boxes_empty_on_focus_and_the_keyboard_resizes_the_panel()
         Run(Sub()
                 P6.Forms.maps = Nothing
                 Dim m As maps = P6.Forms.maps
                 m.Show()
-                Dim full As Integer = m.Panel1.Height
                 m.Adresse.Focus()
                 Assert.Equal("", m.Adresse.Text)
                 Assert.True(m.InputPanel1.Enabled)
-                Assert.Equal(m.InputPanel1.VisibleDesktop.Height, m.Panel1.Height)
+                Assert.Equal(188, m.Panel1.Height)
                 m.InputPanel1.Enabled = False
-                Assert.Equal(full, m.Panel1.Height)
+                Assert.Equal(268, m.Panel1.Height)
                 m.MenuItem2.PerformClick()
+                ' maps_it: focus Départ, type a town, search with Arrivée left as the placeholder.
+                P6.Forms.maps_it = Nothing
+                Dim r As maps_it = P6.Forms.maps_it
+                Dim up As Integer
+                Play(AddressOf r.Show,
+                     AddressOf r.Adresse.Focus,
+                     Sub()
+                         up = r.Panel1.Height
+                         r.Adresse.Text = "Lyon"
+                         Tap(r.Recherche)
+                     End Sub,
+                     Sub()
+                         Assert.Equal(268, r.Panel1.Height)
+                         Assert.True(r.Panel1.Visible)
+                         r.MenuItem2.PerformClick()
+                     End Sub)
+                Assert.Equal(188, up)
+                Assert.Equal(New String() {"Veuillez indiquer un lieu d'arrivée"}, Messages.ToArray())
             End Sub)
     End Sub
 

@@ -30,10 +30,11 @@ Namespace Microsoft.WindowsCE.Forms
             End Set
         End Property
 
-        ' The screen area left visible: the working area, less the keyboard while it is up.
+        ' The phone's desktop (240x320 screen less its 26-pixel top and menu bars), whatever the X
+        ' screen, less the keyboard while it is up.
         Public ReadOnly Property VisibleDesktop() As Rectangle
             Get
-                Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
+                Dim area As New Rectangle(0, 26, 240, 268)
                 If _enabled Then area.Height -= KeyboardHeight
                 Return area
             End Get
