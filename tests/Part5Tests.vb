@@ -12,6 +12,15 @@ Public Class Part5Tests
         Return f
     End Function
 
+    ' Mono's engine-less browsers share one flag: disposing any of them (a map screen's) leaves a
+    ' browser made earlier unable to navigate. So, as in the program, the browser screen is made
+    ' as it opens.
+    Private Shared Sub NoBrowserScreenYet()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        P5.Forms.Smartnavigator = Nothing
+    End Sub
+
     <Fact>
     Public Sub Start_shows_news_and_alert_from_the_site_with_the_alert_heading_red()
         Run(Sub()
@@ -48,6 +57,7 @@ Public Class Part5Tests
     <Fact>
     Public Sub Lire_plus_opens_the_browser_whose_Quitter_returns_to_the_main_screen()
         Run(Sub()
+                NoBrowserScreenYet()
                 Dim f As Ecran_principal = Main()
                 Dim nav As Smartnavigator = Nothing
                 Play(AddressOf f.Button1.PerformClick,
@@ -60,7 +70,7 @@ Public Class Part5Tests
                              item.PerformClick()
                          Next
                      End Sub,
-                     AddressOf P5.Forms.Smartnavigator.MenuItem5.PerformClick)
+                     Sub() nav.MenuItem5.PerformClick())
                 Assert.False(nav.Visible)
                 Assert.True(f.Visible)
             End Sub)
@@ -262,6 +272,7 @@ Public Class Part5Tests
     Public Sub Update_search_offers_the_update_and_its_button_opens_the_download_page()
         Run(Sub()
                 P5.Forms.Update_form = Nothing
+                NoBrowserScreenYet()
                 Dim u As Update_form = P5.Forms.Update_form
                 u.Recherche.Interval = 50
                 Dim text As String = Nothing

@@ -1,5 +1,6 @@
 Imports System.Collections.Concurrent
 Imports System.Reflection
+Imports System.Runtime.ExceptionServices
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -123,7 +124,7 @@ Public Module Ui
             Thread.Sleep(10)
         Loop
         timer.Dispose()
-        If errors.Count > 0 Then Throw errors(0)
+        If errors.Count > 0 Then ExceptionDispatchInfo.Capture(errors(0)).Throw() ' with the step's own stack
         If Date.Now >= deadline Then Throw New TimeoutException("Steps left: " & (steps.Length - index))
     End Sub
 
