@@ -35,8 +35,9 @@ Public Class Part5Tests
     End Sub
 
     <Fact>
-    Public Sub Start_without_the_site_shows_the_error_texts()
+    Public Sub Start_without_the_site_shows_the_error_texts_and_Lire_plus_a_blank_browser()
         Run(Sub()
+                NoBrowserScreenYet()
                 Dim saved As IWebProxy = WebRequest.DefaultWebProxy
                 WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
                 Dim f As New Ecran_principal()
@@ -50,6 +51,11 @@ Public Class Part5Tests
                 Assert.Equal(failed, f.Alerte.Text)
                 Assert.Equal(New String() {failed, failed}, Messages.ToArray())
                 Assert.Equal("Dernière alerte météorologique:", f.Label2.Text)
+                Play(AddressOf f.Button1.PerformClick,
+                     Sub()
+                         Assert.True(P5.Forms.Smartnavigator.Visible)
+                         P5.Forms.Smartnavigator.MenuItem5.PerformClick()
+                     End Sub)
                 f.Close()
             End Sub)
     End Sub
@@ -64,8 +70,10 @@ Public Class Part5Tests
                      Sub()
                          nav = P5.Forms.Smartnavigator
                          Assert.True(nav.Visible)
-                         nav.Adresse.Text = "http://www.meteo-editeur.example/"
-                         nav.Button_navig.PerformClick()
+                         For Each typed As String In New String() {"http://www.meteo-editeur.example/", "www.meteo-editeur.example", ""}
+                             nav.Adresse.Text = typed
+                             nav.Button_navig.PerformClick()
+                         Next
                          For Each item As MenuItem In New MenuItem() {nav.MenuItem2, nav.MenuItem3, nav.MenuItem4, nav.MenuItem17, nav.MenuItem10, nav.MenuItem11, nav.MenuItem12, nav.MenuItem13, nav.MenuItem15}
                              item.PerformClick()
                          Next

@@ -27,20 +27,23 @@ Public Class Ecran_principal
             myWebRequest.UserAgent = USER_AGENT
             myWebRequest.KeepAlive = True
             Dim Resultat As String = ""
-            Dim myWebResponse As WebResponse = myWebRequest.GetResponse()
-            Dim myStreamReader As New IO.StreamReader(myWebResponse.GetResponseStream())
-            Dim LigneHtml As String
-            Do
-                LigneHtml = myStreamReader.ReadLine()
-                ' Each line, including the final Nothing, is appended after a vbCr, so the result
-                ' always starts with vbCr and ends with a trailing vbCr. For lines "a" and "b" it
-                ' gives vbCr & "a" & vbCr & "b" & vbCr.
-                Resultat = Resultat & vbCr & LigneHtml
-                ' This keeps the screen responsive while the page is read, but other events,
-                ' including new clicks, can run before this function returns.
-                Application.DoEvents()
-            Loop Until LigneHtml Is Nothing
-            Return Resultat
+            ' Using closes the reader and the response, whether the page is read or a read fails.
+            Using myWebResponse As WebResponse = myWebRequest.GetResponse()
+                Using myStreamReader As New IO.StreamReader(myWebResponse.GetResponseStream())
+                    Dim LigneHtml As String
+                    Do
+                        LigneHtml = myStreamReader.ReadLine()
+                        ' Each line, including the final Nothing, is appended after a vbCr, so the result
+                        ' always starts with vbCr and ends with a trailing vbCr. For lines "a" and "b" it
+                        ' gives vbCr & "a" & vbCr & "b" & vbCr.
+                        Resultat = Resultat & vbCr & LigneHtml
+                        ' This keeps the screen responsive while the page is read, but other events,
+                        ' including new clicks, can run before this function returns.
+                        Application.DoEvents()
+                    Loop Until LigneHtml Is Nothing
+                    Return Resultat
+                End Using
+            End Using
         Catch
             ' Any failure returns an empty string, so callers cannot tell an empty page from a
             ' failed download.
@@ -133,8 +136,8 @@ Public Class Ecran_principal
             EcranSource2 = New System.IO.StreamReader(monHttpWebResponse2.GetResponseStream())
             liens.Text = EcranSource2.ReadToEnd()
         Catch ex As Exception
-            ' Code 16 shows the critical icon. On failure liens stays empty, and its text is later
-            ' used as a URI.
+            ' Code 16 shows the critical icon. On failure liens stays empty, and "> Lire plus..." then
+            ' opens a blank page.
             MsgBox("Les informations n'ont pas pu être téléchargées. " & _
             "Vérifiez votre connexion internet.", 16, "Impossible d'afficher la page")
         Finally
@@ -188,9 +191,8 @@ Public Class Ecran_principal
         processStartInfo.Close()
     End Sub
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' liens.Text must hold an absolute URI, or the Uri constructor throws before the dialog
-        ' opens.
-        Smartnavigator.WebBrowser1.Navigate(New System.Uri(liens.Text))
+        ' The browser takes the link as text, so an empty one (a failed download) opens a blank page.
+        Smartnavigator.WebBrowser1.Navigate(liens.Text)
         Smartnavigator.ShowDialog()
     End Sub
     Private Sub MenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -268,7 +270,7 @@ Public Class Ecran_principal
     End Sub
 
     Private Sub MenuItem23_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
-        cartes.WebBrowser1.Navigate(New System.Uri("http://www.sat24.com/images.php?country=eu&amp;type=zoom&amp;format=640x480001001&amp;rnd=845969"))
+        cartes.WebBrowser1.Navigate(New System.Uri("http://www.sat24.com/images.php?country=eu&type=zoom&format=640x480001001&rnd=845969"))
         cartes.texte_accueil.Text = "Carte satellite animée Europe"
         cartes.code.Text = "7"
         cartes.ShowDialog()

@@ -1,8 +1,8 @@
 Public Class Smartnavigator
     Private Sub Button_navig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_navig.Click
-        ' New Uri throws on empty text or an address without a scheme, and nothing here catches
-        ' it.
-        WebBrowser1.Navigate(New Uri(Adresse.Text))
+        ' The address goes to the browser as typed, so an empty box or an address without a scheme
+        ' is the browser's to complete.
+        WebBrowser1.Navigate(Adresse.Text)
     End Sub
 
     Private Sub WebBrowser1_Navigated(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles WebBrowser1.Navigated

@@ -20,16 +20,18 @@ Public Class Update_form
             WebReq.KeepAlive = True
 
             Dim Html As String = ""
-            Dim WebResp As WebResponse = WebReq.GetResponse()
-            Dim Reader As StreamReader = New StreamReader(WebResp.GetResponseStream())
-            Dim Line As String
-            Do
-                Line = Reader.ReadLine()
-                Html = Html + ControlChars.Cr + Line
-                Application.DoEvents()
-            Loop While (Not Line Is Nothing)
+            Using WebResp As WebResponse = WebReq.GetResponse()
+                Using Reader As StreamReader = New StreamReader(WebResp.GetResponseStream())
+                    Dim Line As String
+                    Do
+                        Line = Reader.ReadLine()
+                        Html = Html + ControlChars.Cr + Line
+                        Application.DoEvents()
+                    Loop While (Not Line Is Nothing)
 
-            Return Html
+                    Return Html
+                End Using
+            End Using
         Catch
             Return ""
         End Try
@@ -84,6 +86,7 @@ Public Class Update_form
         Catch ex As Exception
             Dim verif As MsgBoxResult
             verif = MsgBox("Problème de connexion. Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
+            Exit Sub
         Finally
             If Not HttpWResponse Is Nothing Then
                 HttpWResponse.Close()

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Public Class calculator
     Private temp As Double
+    Private depart As Double
     Private jour As String
     Private heure As String
     Private minute As String
@@ -11,6 +12,7 @@ Public Class calculator
         ' The button caption doubles as the start/stop state, so both caption strings must stay
         ' identical.
         If Button1.Text = "Démarrer chronomètrage" Then
+            depart = Environment.TickCount - temp * 10
             chrono.Enabled = True
             Button1.Text = "Arrêter et calculer..."
         Else
@@ -23,11 +25,11 @@ Public Class calculator
     End Sub
 
     ''' <summary>
-    ''' chrono ticks every 10 ms, so temp counts hundredths of a second. Example: temp 6150 gives
-    ''' minute 01, seconde 01, milliseconde 50.
+    ''' temp counts the hundredths of a second since the start, read from the tick count, so a late
+    ''' or skipped tick loses no time. Example: temp 6150 gives minute 01, seconde 01, milliseconde 50.
     ''' </summary>
     Private Sub chrono_timer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chrono.Tick
-        temp += 1
+        temp = (Environment.TickCount - depart) \ 10
         heure = Fix((temp - jour * 8640000) / 360000)
         minute = Fix((temp - jour * 8640000 - heure * 360000) / 6000)
         seconde = Fix((temp - jour * 8640000 - heure * 360000 - minute * 6000) / 100)
@@ -53,6 +55,7 @@ Public Class calculator
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         ' Reset leaves chrono running if it was started.
         temp = 0
+        depart = Environment.TickCount
         durée_secondes.Text = "00"
         durée_milisecondes.Text = "'00"
         distance.Text = "00"

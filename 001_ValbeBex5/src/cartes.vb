@@ -114,7 +114,7 @@ Public Class cartes
     End Sub
 
     Private Sub MenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
-        WebBrowser1.Navigate(New Uri("http://www.sat24.com/images.php?country=eu&amp;type=zoom&amp;format=640x480001001&amp;rnd=845969"))
+        WebBrowser1.Navigate(New Uri("http://www.sat24.com/images.php?country=eu&type=zoom&format=640x480001001&rnd=845969"))
         texte_accueil.Text = "Carte satellite animée Europe"
         code.Text = "7"
     End Sub

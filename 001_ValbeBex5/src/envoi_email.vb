@@ -37,7 +37,7 @@ Public Class envoi_email
                 TextBox_emailbody.Text = "http://www.sat24.com/images.php?country=fr&sat=&1206871469750"
             End If
             If cartes.code.Text = "7" Then
-                TextBox_emailbody.Text = "http://www.sat24.com/images.php?country=eu&amp;type=zoom&amp;format=640x480001001&amp;rnd=845969"
+                TextBox_emailbody.Text = "http://www.sat24.com/images.php?country=eu&type=zoom&format=640x480001001&rnd=845969"
             End If
         End If
     End Sub
@@ -84,9 +84,13 @@ Public Class envoi_email
             email.To.Add(reci)
             email.Subject = "Alerter par e-mail"
             email.BodyText = TextBox_emailbody.Text
-            Dim myAccount As New Microsoft.WindowsMobile.PocketOutlook.OutlookSession()
-            ' Any failure from building the message up to here goes to the catch.
-            email.Send(myAccount.EmailAccounts(0))
+            ' The message and the session are released once sent, or when Send fails.
+            Using email
+                Using myAccount As New Microsoft.WindowsMobile.PocketOutlook.OutlookSession()
+                    ' Any failure from building the message up to here goes to the catch.
+                    email.Send(myAccount.EmailAccounts(0))
+                End Using
+            End Using
             Validation = MsgBox("E-mail correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "E-mail")
         ' MsgBox blocks, so the form closes only after the user dismisses the confirmation.
         Me.Close()

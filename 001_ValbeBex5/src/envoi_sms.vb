@@ -166,7 +166,7 @@ Public Class envoi_sms
                 TextBox_smsbody.Text = "http://www.sat24.com/images.php?country=fr&sat=&1206871469750"
             End If
             If cartes.code.Text = "7" Then
-                TextBox_smsbody.Text = "http://www.sat24.com/images.php?country=eu&amp;type=zoom&amp;format=640x480001001&amp;rnd=845969"
+                TextBox_smsbody.Text = "http://www.sat24.com/images.php?country=eu&type=zoom&format=640x480001001&rnd=845969"
             End If
         End If
     End Sub

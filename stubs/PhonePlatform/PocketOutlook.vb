@@ -26,14 +26,23 @@ Namespace Microsoft.WindowsMobile.PocketOutlook
         Public Name As String = "Messagerie"
     End Class
 
+    ' The session and the message hold the phone's resources there; here, nothing to release.
     Public Class OutlookSession
+        Implements IDisposable
         Public ReadOnly EmailAccounts As New List(Of EmailAccount)(New EmailAccount() {New EmailAccount()})
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class EmailMessage
+        Implements IDisposable
         Public ReadOnly [To] As New List(Of Recipient)
         Public Subject As String
         Public BodyText As String
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         Public Sub Send(ByVal account As EmailAccount)
             If [To].Count = 0 Then Throw New InvalidOperationException("No recipient.")
