@@ -44,31 +44,29 @@ Public Class maps_it
 
 
     Private Sub Recherche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recherche.Click
-        ' Only the placeholder text is rejected; a field emptied by focus and left blank passes
-        ' on.
-        If Adresse.Text = "Nom de la ville" Then
+        ' The placeholder text and an empty field are rejected, each field with its own message.
+        If Adresse.Text = "Nom de la ville" Or Adresse.Text = "" Then
             Dim result = MsgBox("Veuillez indiquer un lieu de départ!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu de départ")
             Exit Sub
         End If
-        If Adresse2.Text = "Nom de la ville" Then
+        If Adresse2.Text = "Nom de la ville" Or Adresse2.Text = "" Then
             Dim result = MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu d'arrivée")
             Exit Sub
         End If
-        ' Both town names go into the query string as typed.
-        WebBrowser1.Navigate(New System.Uri("http://maps.google.fr/maps?f=d&source=s_d&saddr=" & Adresse.Text & "&daddr=" & Adresse2.Text)) ' Redirige vers Google Maps.'
+        ' Both town names go into the query string escaped, so "&", "#" or "+" stay in the name.
+        WebBrowser1.Navigate(New System.Uri("http://maps.google.fr/maps?f=d&source=s_d&saddr=" & Uri.EscapeDataString(Adresse.Text) & "&daddr=" & Uri.EscapeDataString(Adresse2.Text))) ' Redirige vers Google Maps.'
         PictureBox2.Visible = False
         Label1.Visible = False
     End Sub
 
     Private Sub Adresse_Got_focus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Adresse.GotFocus
-        ' Runs on every focus, so a town already typed is erased when the user returns to the
-        ' field.
-        Adresse.Text = "" ' Vide le TextBox au focus'
+        ' Only the placeholder is cleared, so a town already typed stays when the user returns.
+        If Adresse.Text = "Nom de la ville" Then Adresse.Text = "" ' Vide le TextBox au focus'
         InputPanel1.Enabled = True
 
     End Sub
 
-    Private Sub TextBox_adresse_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Adresse.LostFocus
+    Private Sub TextBox_adresse_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Adresse.LostFocus, Adresse2.LostFocus
         InputPanel1.Enabled = False
     End Sub
 
@@ -141,7 +139,7 @@ Public Class maps_it
     End Sub
 
     Private Sub Adresse2_got_focus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Adresse2.GotFocus
-        Adresse2.Text = "" ' Vide le TextBox au focus'
+        If Adresse2.Text = "Nom de la ville" Then Adresse2.Text = "" ' Vide le TextBox au focus'
         InputPanel1.Enabled = True
     End Sub
 End Class

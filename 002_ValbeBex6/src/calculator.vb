@@ -2,7 +2,7 @@ Imports Microsoft.WindowsMobile.forms
 
 Public Class calculator
 
-    Dim temp As Double, jour As String
+    Dim temp As Double, jour As String, depart As Double
 
     Dim heure, minute, seconde, milliseconde As String
 
@@ -12,6 +12,7 @@ Public Class calculator
         ' The caption doubles as the running state; Button1 starts hidden and Touch_button1 is the
         ' visible control.
         If Button1.Text = "Démarrer chronomètrage" Then
+            depart = Environment.TickCount - temp * 10
             chrono.Enabled = True
             Button1.Text = "Arrêter et calculer..."
         Else
@@ -25,9 +26,9 @@ Public Class calculator
 
 
     Private Sub chrono_timer(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chrono.Tick
-        ' chrono ticks every 10 ms, so temp counts hundredths of a second; e.g. 1234 gives seconde
-        ' 12 and milliseconde 34.
-        temp = temp + 1
+        ' temp counts the hundredths of a second since the start, read from the tick count, so a
+        ' late or skipped tick loses no time; e.g. 1234 gives seconde 12 and milliseconde 34.
+        temp = (Environment.TickCount - depart) \ 10
         heure = Fix((temp - jour * 8640000) / 360000)
         minute = Fix((temp - jour * 8640000 - heure * 360000) / 6000)
         seconde = Fix((temp - jour * 8640000 - heure * 360000 - minute * 6000) / 100)
@@ -49,6 +50,7 @@ Public Class calculator
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         temp = 0
+        depart = Environment.TickCount
         durée_secondes.Text = "00"
         durée_milisecondes.Text = "'00"
         distance.Text = "00"
@@ -61,6 +63,7 @@ Public Class calculator
 
         ' The hidden Start label holds the running state: "0" stopped, "1" running.
         If Start.Text = "0" Then
+            depart = Environment.TickCount - temp * 10
             chrono.Enabled = True
             Touch_button1.Image = My.Resources._stop
             Start.Text = "1"

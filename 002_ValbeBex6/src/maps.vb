@@ -55,12 +55,12 @@ Public Class maps
     End Sub
 
     Private Sub Recherche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recherche.Click
-        ' Only the exact placeholder text is refused here. Any other text, including an empty box,
-        ' goes on to the search.
-        If (Adresse.Text = "Nom de la ville la plus proche") Then
+        ' The placeholder text and an empty box are refused here; any other text goes on to the
+        ' search.
+        If (Adresse.Text = "Nom de la ville la plus proche") Or (Adresse.Text = "") Then
             Dim erreur_adresse As MsgBoxResult = MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical, "Absence de lieu d'arrivée")
         Else
-            WebBrowser1.Navigate(New System.Uri("http://maps.google.fr/maps?f=q&source=s_q&hl=fr&geocode=&q=" + Adresse.Text))
+            WebBrowser1.Navigate(New System.Uri("http://maps.google.fr/maps?f=q&source=s_q&hl=fr&geocode=&q=" + Uri.EscapeDataString(Adresse.Text)))
 
             ' On cache du coup les deux images créées à la base, étant donné qu'une recherche a déjà été lancée
             PictureBox2.Visible = False
@@ -72,9 +72,8 @@ Public Class maps
 
     ' Permet d'enlever le texte contenu dans la case "Adresse" lorsque celle-ci a le focus, voir coupe d'écran
     Private Sub Adresse_Got_focus(ByVal sender As Object, ByVal e As EventArgs) Handles Adresse.GotFocus
-        ' The box is cleared on every focus, not only the first one, so text typed earlier is lost
-        ' when the user comes back to it.
-        Adresse.Text = ""
+        ' Only the placeholder is cleared, so text typed earlier stays when the user comes back.
+        If Adresse.Text = "Nom de la ville la plus proche" Then Adresse.Text = ""
 
 
         ' Turning the keyboard on raises EnabledChanged, which resizes the panel.
