@@ -69,7 +69,7 @@ Public Class Ecran_principal
     ''' The four downloads run one after another on the UI thread, so the form appears only after
     ''' every request has finished or failed.
     ''' </summary>
-    Private Sub form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Ecran_principal_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
  
 
         'récupération des actualités
@@ -136,10 +136,9 @@ Public Class Ecran_principal
             EcranSource2 = New System.IO.StreamReader(monHttpWebResponse2.GetResponseStream())
             liens.Text = EcranSource2.ReadToEnd()
         Catch ex As Exception
-            ' Code 16 shows the critical icon. On failure liens stays empty, and "> Lire plus..." then
-            ' opens a blank page.
+            ' On failure liens stays empty, and "> Lire plus..." then opens a blank page.
             MsgBox("Les informations n'ont pas pu être téléchargées. " & _
-            "Vérifiez votre connexion internet.", 16, "Impossible d'afficher la page")
+            "Vérifiez votre connexion internet.", MsgBoxStyle.Critical, "Impossible d'afficher la page")
         Finally
             If Not (monHttpWebResponse2 Is Nothing) Then monHttpWebResponse2.Close()
             If Not (EcranSource2 Is Nothing) Then EcranSource2.Close()
@@ -163,7 +162,7 @@ Public Class Ecran_principal
             avis_alerte.Text = EcranSource3.ReadToEnd()
         Catch ex As Exception
             MsgBox("Les informations n'ont pas pu être téléchargées. " & _
-            "Vérifiez votre connexion internet.", 16, "Impossible d'afficher la page")
+            "Vérifiez votre connexion internet.", MsgBoxStyle.Critical, "Impossible d'afficher la page")
         Finally
             If Not (monHttpWebResponse3 Is Nothing) Then monHttpWebResponse3.Close()
             If Not (EcranSource3 Is Nothing) Then EcranSource3.Close()
@@ -185,10 +184,10 @@ Public Class Ecran_principal
     Private Sub MenuItem7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         ' Close frees this object's handle without waiting, so the editor keeps running on its
         ' own.
-        Dim processStartInfo As New System.Diagnostics.Process()
-        processStartInfo.StartInfo.FileName = "pWord.exe"
-        processStartInfo.Start()
-        processStartInfo.Close()
+        Dim monProcessus As New System.Diagnostics.Process()
+        monProcessus.StartInfo.FileName = "pWord.exe"
+        monProcessus.Start()
+        monProcessus.Close()
     End Sub
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The browser takes the link as text, so an empty one (a failed download) opens a blank page.
@@ -200,10 +199,10 @@ Public Class Ecran_principal
     End Sub
 
     Private Sub MenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
-        Dim processStartInfo As New System.Diagnostics.Process()
-        processStartInfo.StartInfo.FileName = "PhoneAgent.exe"
-        processStartInfo.Start()
-        processStartInfo.Close()
+        Dim monProcessus As New System.Diagnostics.Process()
+        monProcessus.StartInfo.FileName = "PhoneAgent.exe"
+        monProcessus.Start()
+        monProcessus.Close()
     End Sub
 
     Private Sub MenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem15.Click
