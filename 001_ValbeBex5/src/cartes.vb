@@ -37,29 +37,29 @@ Public Class cartes
     Private Sub cartes_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
 
         'HAUT
-        If e.KeyCode = 38 Then
+        If e.KeyCode = Keys.Up Then
 
 
         End If
 
         'BAS
-        If e.KeyCode = 40 Then
+        If e.KeyCode = Keys.Down Then
 
 
         End If
 
         'GAUCHE
-        If e.KeyCode = 37 Then
+        If e.KeyCode = Keys.Left Then
 
 
         End If
 
         'DROITE
-        If e.KeyCode = 39 Then
+        If e.KeyCode = Keys.Right Then
 
         End If
 
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
         End If
 
     End Sub
