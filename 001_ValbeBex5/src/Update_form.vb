@@ -84,8 +84,7 @@ Public Class Update_form
             PageStream = New StreamReader(HttpWResponse.GetResponseStream)
             resultat_verification_maj.Text = PageStream.ReadToEnd
         Catch ex As Exception
-            Dim verif As MsgBoxResult
-            verif = MsgBox("Problème de connexion. Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
+            MsgBox("Problème de connexion. Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
             Exit Sub
         Finally
             If Not HttpWResponse Is Nothing Then
@@ -116,8 +115,7 @@ Public Class Update_form
                 PageStream_maj_activee = New StreamReader(HttpWResponse_maj_activee.GetResponseStream)
                 resultat_maj.Text = PageStream_maj_activee.ReadToEnd
             Catch ex As Exception
-                Dim verif As MsgBoxResult
-                verif = MsgBox("Problème de connexion. Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
+                MsgBox("Problème de connexion. Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
             Finally
                 If Not HttpWResponse_maj_activee Is Nothing Then
                     HttpWResponse_maj_activee.Close()

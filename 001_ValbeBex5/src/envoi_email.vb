@@ -79,7 +79,6 @@ Public Class envoi_email
         MenuItem2.Enabled = False
         Try
             Dim email As New Microsoft.WindowsMobile.PocketOutlook.EmailMessage()
-            Dim Validation As MsgBoxResult
             Dim reci As New Microsoft.WindowsMobile.PocketOutlook.Recipient("", TextBox_contact.Text)
             email.To.Add(reci)
             email.Subject = "Alerter par e-mail"
@@ -91,7 +90,7 @@ Public Class envoi_email
                     email.Send(myAccount.EmailAccounts(0))
                 End Using
             End Using
-            Validation = MsgBox("E-mail correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "E-mail")
+            MsgBox("E-mail correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "E-mail")
         ' MsgBox blocks, so the form closes only after the user dismisses the confirmation.
         Me.Close()
       ouvert_depuis.Text = ""
@@ -106,11 +105,10 @@ Public Class envoi_email
             MenuItem2.Enabled = True
 
         Catch ex As Exception
-            Dim Validation As MsgBoxResult
             ' The message is chosen only by whether the address box is empty, not by the
             ' exception; every other failure is reported as a network error.
             If TextBox_contact.Text = "" Then
-                Validation = MsgBox("Erreur. Ajouter un destinataire au message.", MsgBoxStyle.Critical, "Préparation à l'envoi")
+                MsgBox("Erreur. Ajouter un destinataire au message.", MsgBoxStyle.Critical, "Préparation à l'envoi")
                 Me.Text = "Alerter par e-mail"
                 TextBox_contact.Enabled = True
                 TextBox_emailbody.Enabled = True
@@ -118,7 +116,7 @@ Public Class envoi_email
                 MenuItem1.Enabled = True
                 MenuItem2.Enabled = True
             Else
-                Validation = MsgBox("Le message n'a pas pu être envoyé à " & TextBox_contact.Text & ". Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
+                MsgBox("Le message n'a pas pu être envoyé à " & TextBox_contact.Text & ". Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
                 Me.Text = "Alerter par e-mail"
                 TextBox_contact.Enabled = True
                 TextBox_emailbody.Enabled = True

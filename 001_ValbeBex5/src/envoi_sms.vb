@@ -72,7 +72,7 @@ Public Class envoi_sms
             myMsg.RequestDeliveryReport = True
             myMsg.Send()
 
-            Dim res As MsgBoxResult = MsgBox("Message correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "Message envoyé")
+            MsgBox("Message correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "Message envoyé")
             ' The fields and menus are reset after Close, to the same state MenuItem6 leaves them
             ' in.
             Me.Close()
@@ -93,7 +93,7 @@ Public Class envoi_sms
             ' The error shown depends only on whether the contact name is empty. Both branches
             ' re-enable the controls but keep the typed text, so the user can retry.
             If TextBox_contact.Text = "" Then
-                Dim res2 As MsgBoxResult = MsgBox("Erreur. Ajouter un destinataire au message.", MsgBoxStyle.Critical, "Préparation à l'envoi")
+                MsgBox("Erreur. Ajouter un destinataire au message.", MsgBoxStyle.Critical, "Préparation à l'envoi")
                 Me.Text = "Alerter par sms"
                 TextBox_contact.Enabled = True
                 TextBox_smsbody.Enabled = True
@@ -101,7 +101,7 @@ Public Class envoi_sms
                 MenuItem1.Enabled = True
                 MenuItem2.Enabled = True
             Else
-                Dim res As MsgBoxResult = MsgBox("Le message n'a pas pu être envoyé à " & TextBox_contact.Text & ". Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
+                MsgBox("Le message n'a pas pu être envoyé à " & TextBox_contact.Text & ". Réessayez ultérieurement sous couverture réseau suffisante.", MsgBoxStyle.Critical, "Erreur réseau")
                 Me.Text = "Alerter par sms"
                 TextBox_contact.Enabled = True
                 TextBox_smsbody.Enabled = True

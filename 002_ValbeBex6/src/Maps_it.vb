@@ -46,11 +46,11 @@ Public Class maps_it
     Private Sub Recherche_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Recherche.Click
         ' The placeholder text and an empty field are rejected, each field with its own message.
         If Adresse.Text = "Nom de la ville" Or Adresse.Text = "" Then
-            Dim result = MsgBox("Veuillez indiquer un lieu de départ!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu de départ")
+            MsgBox("Veuillez indiquer un lieu de départ!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu de départ")
             Exit Sub
         End If
         If Adresse2.Text = "Nom de la ville" Or Adresse2.Text = "" Then
-            Dim result = MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu d'arrivée")
+            MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Absence de lieu d'arrivée")
             Exit Sub
         End If
         ' Both town names go into the query string escaped, so "&", "#" or "+" stay in the name.
@@ -91,7 +91,7 @@ Public Class maps_it
                 p.Start()
                 p.Close()
             Catch ex2 As Exception
-                Dim result = MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir Google Maps. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Impossible de lancer Google Maps")
+                MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir Google Maps. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Impossible de lancer Google Maps")
                 Exit Sub
             End Try
         End Try
@@ -124,7 +124,7 @@ Public Class maps_it
                         p.Start()
                         p.Close()
                     Catch ex4 As Exception
-                        Dim result = MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir TomTom. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Impossible de lancer TomTom")
+                        MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir TomTom. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Impossible de lancer TomTom")
                         Exit Sub
                     End Try
                 End Try

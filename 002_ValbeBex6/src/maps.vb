@@ -58,7 +58,7 @@ Public Class maps
         ' The placeholder text and an empty box are refused here; any other text goes on to the
         ' search.
         If (Adresse.Text = "Nom de la ville la plus proche") Or (Adresse.Text = "") Then
-            Dim erreur_adresse As MsgBoxResult = MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical, "Absence de lieu d'arrivée")
+            MsgBox("Veuillez indiquer un lieu d'arrivée", MsgBoxStyle.Critical, "Absence de lieu d'arrivée")
         Else
             WebBrowser1.Navigate(New System.Uri("http://maps.google.fr/maps?f=q&source=s_q&hl=fr&geocode=&q=" + Uri.EscapeDataString(Adresse.Text)))
 
@@ -117,7 +117,7 @@ Public Class maps
 
             Catch ex_3 As Exception
 
-                Dim erreur_start_googlemaps As MsgBoxResult = MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir Google Maps. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical, "Impossible de lancer Google Maps")
+                MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir Google Maps. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical, "Impossible de lancer Google Maps")
 
             End Try
 
@@ -155,7 +155,7 @@ Public Class maps
                         myNewProcess.Close()
                     Catch ex_4 As Exception
 
-                        Dim erreur_start_tomtom As MsgBoxResult = MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir TomTom. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical, "Impossible de lancer TomTom")
+                        MsgBox("Erreur. ZENRETIX Maps n'arrive pas à ouvrir TomTom. Vérifiez que celui-ci est correctement installé.", MsgBoxStyle.Critical, "Impossible de lancer TomTom")
 
                     End Try
 
