@@ -59,7 +59,7 @@ Public Class calculator
         texte_resultat.Visible = False
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Touch_button1.Click
+    Private Sub Touch_button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Touch_button1.Click
 
         ' The hidden Start label holds the running state: "0" stopped, "1" running.
         If Start.Text = "0" Then
