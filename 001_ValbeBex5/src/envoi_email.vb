@@ -11,7 +11,7 @@ Public Class envoi_email
 
     Private VisibleRect As Rectangle
 
-    Private Sub envoi_sms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub envoi_email_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Keeps the panel's full height before the input panel can shrink it, so
         ' InputPanel1_EnabledChanged can restore it later.
         Heightpanel.Text = Panel1.Height
@@ -47,12 +47,12 @@ Public Class envoi_email
     ''' "cartes" again.
     ''' </summary>
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
-      ouvert_depuis.Text = ""
-      TextBox_emailbody.Text = ""
-      TextBox_contact.Text = ""
-      PictureBox_contact.Image = My.Resources.Avatar
-      Me.Close()
-      Ecran_principal.Show()
+        ouvert_depuis.Text = ""
+        TextBox_emailbody.Text = ""
+        TextBox_contact.Text = ""
+        PictureBox_contact.Image = My.Resources.Avatar
+        Me.Close()
+        Ecran_principal.Show()
     End Sub
 
 
@@ -91,12 +91,12 @@ Public Class envoi_email
                 End Using
             End Using
             MsgBox("E-mail correctement envoyé à " & TextBox_contact.Text & ".", MsgBoxStyle.Information, "E-mail")
-        ' MsgBox blocks, so the form closes only after the user dismisses the confirmation.
-        Me.Close()
-      ouvert_depuis.Text = ""
-      TextBox_emailbody.Text = ""
-      TextBox_contact.Text = ""
-      PictureBox_contact.Image = My.Resources.Avatar
+            ' MsgBox blocks, so the form closes only after the user dismisses the confirmation.
+            Me.Close()
+            ouvert_depuis.Text = ""
+            TextBox_emailbody.Text = ""
+            TextBox_contact.Text = ""
+            PictureBox_contact.Image = My.Resources.Avatar
             Me.Text = "Alerter par e-mail"
             TextBox_contact.Enabled = True
             TextBox_emailbody.Enabled = True
