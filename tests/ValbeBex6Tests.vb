@@ -1,10 +1,10 @@
 Imports ValbeBex._6
 
-''' <summary>The jobs of 002_ValbeBex6: road maps, route search and the chronometer.</summary>
-Public Class Part6Tests
+''' <summary>002_ValbeBex6: road maps, route search and the chronometer.</summary>
+Public Class ValbeBex6Tests
 
     Private Shared Function Main() As Ecran_principal
-        Dim f As Ecran_principal = P6.Forms.Ecran_principal
+        Dim f As Ecran_principal = MyProject6.Forms.Ecran_principal
         If Not f.Visible Then f.Show()
         Return f
     End Function
@@ -12,14 +12,14 @@ Public Class Part6Tests
     <Fact>
     Public Sub Main_screen_menu_opens_the_road_maps_and_the_chronometer()
         Run(Sub()
-                P6.Forms.maps = Nothing
-                P6.Forms.calculator = Nothing
+                MyProject6.Forms.maps = Nothing
+                MyProject6.Forms.calculator = Nothing
                 Main().MenuItem2.PerformClick()
-                Assert.True(P6.Forms.maps.Visible)
-                P6.Forms.maps.MenuItem2.PerformClick()
+                Assert.True(MyProject6.Forms.maps.Visible)
+                MyProject6.Forms.maps.MenuItem2.PerformClick()
                 Main().MenuItem3.PerformClick()
-                Assert.True(P6.Forms.calculator.Visible)
-                P6.Forms.calculator.MenuItem1.PerformClick()
+                Assert.True(MyProject6.Forms.calculator.Visible)
+                MyProject6.Forms.calculator.MenuItem1.PerformClick()
                 Assert.True(Main().Visible)
             End Sub)
     End Sub
@@ -27,15 +27,15 @@ Public Class Part6Tests
     <Fact>
     Public Sub Maps_and_route_screens_switch_both_ways_again_and_again()
         Run(Sub()
-                P6.Forms.maps = Nothing
-                P6.Forms.maps_it = Nothing
+                MyProject6.Forms.maps = Nothing
+                MyProject6.Forms.maps_it = Nothing
                 Dim onScreen As New List(Of String)
-                Dim note As Action = Sub() onScreen.Add(If(P6.Forms.maps.Visible, "maps ", "") & If(P6.Forms.maps_it.Visible, "maps_it", ""))
+                Dim note As Action = Sub() onScreen.Add(If(MyProject6.Forms.maps.Visible, "maps ", "") & If(MyProject6.Forms.maps_it.Visible, "maps_it", ""))
                 Play(AddressOf Main().MenuItem2.PerformClick,
-                     Sub() P6.Forms.maps.MenuItem5.PerformClick(), note,
-                     Sub() P6.Forms.maps_it.MenuItem5.PerformClick(), note,
-                     Sub() P6.Forms.maps.MenuItem5.PerformClick(), note,
-                     Sub() P6.Forms.maps_it.MenuItem2.PerformClick(), note)
+                     Sub() MyProject6.Forms.maps.MenuItem5.PerformClick(), note,
+                     Sub() MyProject6.Forms.maps_it.MenuItem5.PerformClick(), note,
+                     Sub() MyProject6.Forms.maps.MenuItem5.PerformClick(), note,
+                     Sub() MyProject6.Forms.maps_it.MenuItem2.PerformClick(), note)
                 Assert.Equal(New String() {"maps_it", "maps ", "maps_it", ""}, onScreen.ToArray())
             End Sub)
     End Sub
@@ -43,8 +43,8 @@ Public Class Part6Tests
     <Fact>
     Public Sub Maps_searches_a_town_and_refuses_the_placeholder()
         Run(Sub()
-                P6.Forms.maps = Nothing
-                Dim m As maps = P6.Forms.maps
+                MyProject6.Forms.maps = Nothing
+                Dim m As maps = MyProject6.Forms.maps
                 Play(AddressOf m.Show,
                      Sub() Tap(m.Recherche),
                      Sub()
@@ -63,8 +63,8 @@ Public Class Part6Tests
     <Fact>
     Public Sub Address_boxes_empty_on_focus_and_the_keyboard_resizes_the_panel()
         Run(Sub()
-                P6.Forms.maps = Nothing
-                Dim m As maps = P6.Forms.maps
+                MyProject6.Forms.maps = Nothing
+                Dim m As maps = MyProject6.Forms.maps
                 m.Show()
                 m.Adresse.Focus()
                 Assert.Equal("", m.Adresse.Text)
@@ -74,8 +74,8 @@ Public Class Part6Tests
                 Assert.Equal(268, m.Panel1.Height)
                 m.MenuItem2.PerformClick()
                 ' maps_it: focus Départ, type a town, search with Arrivée left as the placeholder.
-                P6.Forms.maps_it = Nothing
-                Dim r As maps_it = P6.Forms.maps_it
+                MyProject6.Forms.maps_it = Nothing
+                Dim r As maps_it = MyProject6.Forms.maps_it
                 Dim up As Integer
                 Play(AddressOf r.Show,
                      AddressOf r.Adresse.Focus,
@@ -97,8 +97,8 @@ Public Class Part6Tests
     <Fact>
     Public Sub Route_search_refuses_each_placeholder_with_its_own_message()
         Run(Sub()
-                P6.Forms.maps_it = Nothing
-                Dim r As maps_it = P6.Forms.maps_it
+                MyProject6.Forms.maps_it = Nothing
+                Dim r As maps_it = MyProject6.Forms.maps_it
                 Play(AddressOf r.Show,
                      Sub() Tap(r.Recherche),
                      Sub()
@@ -120,8 +120,8 @@ Public Class Part6Tests
     <Fact>
     Public Sub Chronometer_picture_button_starts_and_stops_and_reset_hides_the_result()
         Run(Sub()
-                P6.Forms.calculator = Nothing
-                Dim c As calculator = P6.Forms.calculator
+                MyProject6.Forms.calculator = Nothing
+                Dim c As calculator = MyProject6.Forms.calculator
                 Play(Sub() Main().MenuItem3.PerformClick(),
                      Sub() Tap(c.Touch_button1),
                      Until(Function() c.durée_secondes.Text = "03"),
@@ -141,8 +141,8 @@ Public Class Part6Tests
     Public Sub Maps_menu_starts_Google_Maps_and_TomTom_from_their_phone_paths()
         Dim log As String = Path.Combine(Path.GetDirectoryName(NewOutbox()), "phone-programs.log")
         Run(Sub()
-                P6.Forms.maps = Nothing
-                Dim m As maps = P6.Forms.maps
+                MyProject6.Forms.maps = Nothing
+                Dim m As maps = MyProject6.Forms.maps
                 Play(AddressOf m.Show, AddressOf m.MenuItem3.PerformClick, AddressOf m.MenuItem4.PerformClick, AddressOf m.MenuItem2.PerformClick)
                 Assert.Empty(Messages)
             End Sub)

@@ -1,13 +1,13 @@
 Imports System.Net
 Imports ValbeBex._5
 
-''' <summary>The jobs of 001_ValbeBex5, the weather-watch program, run from its main screen.</summary>
-Public Class Part5Tests
+''' <summary>001_ValbeBex5, the weather-watch program, used from its main screen.</summary>
+Public Class ValbeBex5Tests
     Private Const Editeur As String = "www.meteo-editeur.example"
     Private Const Updates As String = "www.meteo-updates.example"
 
     Private Shared Function Main() As Ecran_principal
-        Dim f As Ecran_principal = P5.Forms.Ecran_principal
+        Dim f As Ecran_principal = MyProject5.Forms.Ecran_principal
         If Not f.Visible Then f.Show()
         Return f
     End Function
@@ -18,13 +18,13 @@ Public Class Part5Tests
     Private Shared Sub NoBrowserScreenYet()
         GC.Collect()
         GC.WaitForPendingFinalizers()
-        P5.Forms.Smartnavigator = Nothing
+        MyProject5.Forms.Smartnavigator = Nothing
     End Sub
 
     <Fact>
     Public Sub Start_shows_news_and_alert_from_the_site_with_the_alert_heading_red()
         Run(Sub()
-                P5.Forms.Ecran_principal = Nothing
+                MyProject5.Forms.Ecran_principal = Nothing
                 Dim f As Ecran_principal = Main()
                 Assert.Equal(Site(Editeur, "commons_allversions/actualites/actualites_meteo.htm"), f.Actualites.Text)
                 Assert.Equal(Site(Editeur, "commons_allversions/infos_bulles/alertes_meteo.htm"), f.Alerte.Text)
@@ -53,8 +53,8 @@ Public Class Part5Tests
                 Assert.Equal("Dernière alerte météorologique:", f.Label2.Text)
                 Play(AddressOf f.Button1.PerformClick,
                      Sub()
-                         Assert.True(P5.Forms.Smartnavigator.Visible)
-                         P5.Forms.Smartnavigator.MenuItem5.PerformClick()
+                         Assert.True(MyProject5.Forms.Smartnavigator.Visible)
+                         MyProject5.Forms.Smartnavigator.MenuItem5.PerformClick()
                      End Sub)
                 f.Close()
             End Sub)
@@ -68,7 +68,7 @@ Public Class Part5Tests
                 Dim nav As Smartnavigator = Nothing
                 Play(AddressOf f.Button1.PerformClick,
                      Sub()
-                         nav = P5.Forms.Smartnavigator
+                         nav = MyProject5.Forms.Smartnavigator
                          Assert.True(nav.Visible)
                          For Each typed As String In New String() {"http://www.meteo-editeur.example/", "www.meteo-editeur.example", ""}
                              nav.Adresse.Text = typed
@@ -87,15 +87,15 @@ Public Class Part5Tests
     <Fact>
     Public Sub Transferer_par_SMS_puts_the_alert_in_a_locked_body()
         Run(Sub()
-                P5.Forms.envoi_sms = Nothing
+                MyProject5.Forms.envoi_sms = Nothing
                 Dim f As Ecran_principal = Main()
-                Dim body As TextBox = P5.Forms.envoi_sms.TextBox_smsbody
+                Dim body As TextBox = MyProject5.Forms.envoi_sms.TextBox_smsbody
                 Dim shown As String = Nothing, locked As Boolean
                 Play(AddressOf f.Button2.PerformClick,
                      Sub()
                          shown = body.Text
                          locked = Not body.Enabled
-                         P5.Forms.envoi_sms.MenuItem6.PerformClick()
+                         MyProject5.Forms.envoi_sms.MenuItem6.PerformClick()
                      End Sub)
                 Assert.Equal(f.Alerte.Text, shown)
                 Assert.True(locked)
@@ -105,9 +105,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub SMS_to_a_typed_number_with_a_canned_message_goes_out_with_the_signature()
         Run(Sub()
-                P5.Forms.envoi_sms = Nothing
+                MyProject5.Forms.envoi_sms = Nothing
                 Dim outbox As String = NewOutbox()
-                Dim sms As envoi_sms = P5.Forms.envoi_sms
+                Dim sms As envoi_sms = MyProject5.Forms.envoi_sms
                 Play(AddressOf Main().MenuItem15.PerformClick,
                      Sub()
                          sms.TextBox_contact.Text = "0699887766"
@@ -128,9 +128,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub SMS_without_a_recipient_asks_for_one_and_unlocks_the_fields()
         Run(Sub()
-                P5.Forms.envoi_sms = Nothing
+                MyProject5.Forms.envoi_sms = Nothing
                 Dim outbox As String = NewOutbox()
-                Dim sms As envoi_sms = P5.Forms.envoi_sms
+                Dim sms As envoi_sms = MyProject5.Forms.envoi_sms
                 Dim unlocked As Boolean
                 Play(AddressOf Main().MenuItem15.PerformClick,
                      Sub()
@@ -167,9 +167,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub SMS_contact_chosen_with_the_button_gets_the_message()
         Run(Sub()
-                P5.Forms.envoi_sms = Nothing
+                MyProject5.Forms.envoi_sms = Nothing
                 Dim outbox As String = NewOutbox()
-                Dim sms As envoi_sms = P5.Forms.envoi_sms
+                Dim sms As envoi_sms = MyProject5.Forms.envoi_sms
                 Play(AddressOf Main().MenuItem15.PerformClick,
                      AddressOf sms.Button_contact.PerformClick,
                      AddressOf PickSecondContact,
@@ -187,9 +187,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub Email_to_a_typed_address_goes_out_through_the_first_account()
         Run(Sub()
-                P5.Forms.envoi_email = Nothing
+                MyProject5.Forms.envoi_email = Nothing
                 Dim outbox As String = NewOutbox()
-                Dim mail As envoi_email = P5.Forms.envoi_email
+                Dim mail As envoi_email = MyProject5.Forms.envoi_email
                 ' Two e-mails one after the other through the same screen: the second finds it unlocked.
                 For Each address As String In New String() {"voisin@exemple.example", "mairie@exemple.example"}
                     Play(AddressOf Main().MenuItem16.PerformClick,
@@ -211,8 +211,8 @@ Public Class Part5Tests
     <Fact>
     Public Sub Email_Contacts_button_fills_the_address_of_the_chosen_contact()
         Run(Sub()
-                P5.Forms.envoi_email = Nothing
-                Dim mail As envoi_email = P5.Forms.envoi_email
+                MyProject5.Forms.envoi_email = Nothing
+                Dim mail As envoi_email = MyProject5.Forms.envoi_email
                 Dim address As String = Nothing
                 Play(AddressOf Main().MenuItem16.PerformClick,
                      AddressOf mail.Button_contact.PerformClick,
@@ -228,9 +228,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub Alerter_Nuage_Logiciels_mails_the_publisher()
         Run(Sub()
-                P5.Forms.alerte_zenretix = Nothing
+                MyProject5.Forms.alerte_zenretix = Nothing
                 Dim outbox As String = NewOutbox()
-                Dim alert As alerte_zenretix = P5.Forms.alerte_zenretix
+                Dim alert As alerte_zenretix = MyProject5.Forms.alerte_zenretix
                 Play(AddressOf Main().MenuItem3.PerformClick,
                      Sub()
                          Assert.Equal("Alerter Nuage Logiciels", alert.Text)
@@ -257,8 +257,8 @@ Public Class Part5Tests
     <Fact>
     Public Sub Chronometer_gives_a_kilometre_for_three_seconds_and_resets()
         Run(Sub()
-                P5.Forms.calculator = Nothing
-                Dim c As calculator = P5.Forms.calculator
+                MyProject5.Forms.calculator = Nothing
+                Dim c As calculator = MyProject5.Forms.calculator
                 Play(AddressOf Main().MenuItem8.PerformClick,
                      AddressOf c.Button1.PerformClick,
                      Until(Function() c.durée_secondes.Text = "03"),
@@ -279,9 +279,9 @@ Public Class Part5Tests
     <Fact>
     Public Sub Update_search_offers_the_update_and_its_button_opens_the_download_page()
         Run(Sub()
-                P5.Forms.Update_form = Nothing
+                MyProject5.Forms.Update_form = Nothing
                 NoBrowserScreenYet()
-                Dim u As Update_form = P5.Forms.Update_form
+                Dim u As Update_form = MyProject5.Forms.Update_form
                 u.Recherche.Interval = 50
                 Dim text As String = Nothing
                 Play(AddressOf Main().MenuItem24.PerformClick,
@@ -292,8 +292,8 @@ Public Class Part5Tests
                          u.Button2.PerformClick()
                      End Sub,
                      Sub()
-                         Assert.True(P5.Forms.Smartnavigator.Visible)
-                         P5.Forms.Smartnavigator.MenuItem5.PerformClick()
+                         Assert.True(MyProject5.Forms.Smartnavigator.Visible)
+                         MyProject5.Forms.Smartnavigator.MenuItem5.PerformClick()
                      End Sub)
                 Assert.Equal(Site(Updates, "synchronisation_versions2.5m/MAJ_OUI.htm"), text)
                 Assert.False(u.Visible)
@@ -303,8 +303,8 @@ Public Class Part5Tests
     <Fact>
     Public Sub Update_search_says_none_is_available_when_the_code_matches_the_page()
         Run(Sub()
-                P5.Forms.Update_form = Nothing
-                Dim u As Update_form = P5.Forms.Update_form
+                MyProject5.Forms.Update_form = Nothing
+                Dim u As Update_form = MyProject5.Forms.Update_form
                 u.Recherche.Interval = 50
                 u.MAJ_CODE.Text = Site(Updates, "synchronisation_versions2.5m/verification_maj.htm")
                 Play(AddressOf Main().MenuItem24.PerformClick,
@@ -327,8 +327,8 @@ Public Class Part5Tests
                 Dim titles As String() = {"Vigilance Météo France", "Avis d'évènements dangereux", "Détection des cellules orageuses",
                     "Radar d'impacts de foudre en France", "Radar animé d'impacts de foudre en Europe", "Carte satellite animée France", "Carte satellite animée Europe"}
                 For i As Integer = 0 To 6
-                    P5.Forms.cartes = Nothing
-                    Dim map As cartes = P5.Forms.cartes
+                    MyProject5.Forms.cartes = Nothing
+                    Dim map As cartes = MyProject5.Forms.cartes
                     Dim own As MenuItem() = {map.MenuItem8, map.MenuItem9, map.MenuItem11, map.MenuItem12, map.MenuItem13, map.MenuItem14, map.MenuItem15}
                     Play(AddressOf entries(i).PerformClick,
                          Sub()
@@ -347,22 +347,22 @@ Public Class Part5Tests
     <Fact>
     Public Sub Map_link_prefills_the_SMS_and_the_email_opened_from_the_map_screen()
         Run(Sub()
-                P5.Forms.cartes = Nothing
-                P5.Forms.envoi_sms = Nothing
-                P5.Forms.envoi_email = Nothing
-                Dim map As cartes = P5.Forms.cartes
+                MyProject5.Forms.cartes = Nothing
+                MyProject5.Forms.envoi_sms = Nothing
+                MyProject5.Forms.envoi_email = Nothing
+                Dim map As cartes = MyProject5.Forms.cartes
                 Dim link As String = "http://meteocentre.com/lightning/foudrefr_zeus.gif"
                 Dim smsBody As String = Nothing, mailBody As String = Nothing
                 Play(AddressOf Main().MenuItem20.PerformClick,
                      AddressOf map.MenuItem17.PerformClick,
                      Sub()
-                         smsBody = P5.Forms.envoi_sms.TextBox_smsbody.Text
-                         P5.Forms.envoi_sms.MenuItem6.PerformClick()
+                         smsBody = MyProject5.Forms.envoi_sms.TextBox_smsbody.Text
+                         MyProject5.Forms.envoi_sms.MenuItem6.PerformClick()
                      End Sub,
                      AddressOf map.MenuItem18.PerformClick,
                      Sub()
-                         mailBody = P5.Forms.envoi_email.TextBox_emailbody.Text
-                         P5.Forms.envoi_email.MenuItem6.PerformClick()
+                         mailBody = MyProject5.Forms.envoi_email.TextBox_emailbody.Text
+                         MyProject5.Forms.envoi_email.MenuItem6.PerformClick()
                      End Sub,
                      AddressOf map.MenuItem3.PerformClick)
                 Assert.Equal(link, smsBody)
@@ -376,12 +376,12 @@ Public Class Part5Tests
                 Dim shown As Boolean
                 Play(AddressOf Main().MenuItem10.PerformClick,
                      Sub()
-                         shown = P5.Forms.about.Visible
-                         Assert.Equal("À propos", P5.Forms.about.texte_accueil.Text)
-                         P5.Forms.about.MenuItem1.PerformClick()
+                         shown = MyProject5.Forms.about.Visible
+                         Assert.Equal("À propos", MyProject5.Forms.about.texte_accueil.Text)
+                         MyProject5.Forms.about.MenuItem1.PerformClick()
                      End Sub)
                 Assert.True(shown)
-                Assert.False(P5.Forms.about.Visible)
+                Assert.False(MyProject5.Forms.about.Visible)
             End Sub)
     End Sub
 
