@@ -1,4 +1,4 @@
-Imports Microsoft.WindowsMobile.forms
+Imports Microsoft.WindowsMobile.Forms
 
 Public Class calculator
 
